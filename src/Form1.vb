@@ -73,13 +73,13 @@ Public Class Form1
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
         ' When the file is missing, the tree is left unchanged.
         If My.Computer.FileSystem.FileExists(mydocs & "\TV.ini") Then
-            FillTree(mydocs & "\TV.ini")
+            FillTree(mydocs & "\TV.ini", TreeView1)
         End If
     End Sub
 
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
         If My.Computer.FileSystem.FileExists(mydocs & "\Rad.ini") Then
-            FillTree(mydocs & "\Rad.ini")
+            FillTree(mydocs & "\Rad.ini", TreeView1)
         End If
     End Sub
 
@@ -109,6 +109,8 @@ Public Class Form1
         AxWindowsMediaPlayer1.URL = ""
         MsgBox("Your 15 mins trial has ended, You can re-run the program for another 15 mins or" & vbCr & _
                "Activate the program by re-running the program and entering a valid serial number when prompted.")
+        ' Mono ignores Close on a disabled form.
+        Me.Enabled = True
         Me.Close()
     End Sub
 

@@ -3,7 +3,7 @@ Imports System.IO.IsolatedStorage
 
 Module Functions
 
-    Function FillTree(ByVal file As String)
+    Function FillTree(ByVal file As String, ByVal tree As TreeView)
         Dim y As Integer
         Dim items As String
         Dim lv As String
@@ -13,7 +13,7 @@ Module Functions
         Dim tvlist As String
         Dim result As Boolean = False
         tvlist = ""
-        Form1.TreeView1.Nodes.Clear()
+        tree.Nodes.Clear()
         Try
             FileOpen(1, file, OpenMode.Input)
             x = 0
@@ -25,13 +25,13 @@ Module Functions
             Do While Not EOF(1)
                 items = LineInput(1)
                 cnt1 = LineInput(1)
-                Form1.TreeView1.Nodes.Add(items)
+                tree.Nodes.Add(items)
 
                 'Loop through Channel List
                 For y = 1 To Val(cnt1)
                     lv = LineInput(1)
                     i = LineInput(1)
-                    Form1.TreeView1.Nodes(x).Nodes.Add(lv).Tag = i
+                    tree.Nodes(x).Nodes.Add(lv).Tag = i
                 Next
 
                 x = x + 1
@@ -40,7 +40,7 @@ Module Functions
         Catch ex As Exception
             MsgBox("Error: " & ex.Message & vbCr)
         End Try
-        Form1.Text = "GoggleboxTV - " + tvlist
+        tree.FindForm.Text = "GoggleboxTV - " + tvlist
         result = True
         Return result
     End Function

@@ -16,6 +16,8 @@ Public Class UpdateForm
         End If
         Label2.Text = Label2.Text + curver
         Me.Refresh()
+        ' Mono's DownloadFile does not create a missing target folder.
+        My.Computer.FileSystem.CreateDirectory(Form1.mydocs + "\update")
         Try
             My.Computer.Network.DownloadFile("http://www.listupdates.example/update/version.txt", MyDocs + "/update/version.txt")
         Catch ex As Exception
