@@ -68,13 +68,13 @@ http://music.example/two.asx
     End Sub
 End Module
 
-' Answers each modal dialog as it opens: types Reply into its text box, if it has one, and presses
-' its first button. Said holds what each dialog said.
+' Answers each modal dialog as it opens, as a user would: types a wrong serial (never the real one)
+' into its text box, if it has one, and presses its default button. Said holds what each dialog said:
+' Mono's message box keeps its text in msgbox_text, the input box in a label.
 Class Dialogs
     Implements IDisposable
 
     Public ReadOnly Said As New List(Of String)
-    Public Reply As String = "not-a-serial"
     Public OnAnswer As Action = Sub()
                                 End Sub
     Private WithEvents Clock As New Timer With {.Interval = 20, .Enabled = True}
@@ -85,7 +85,7 @@ Class Dialogs
             Said.Add(If(message Is Nothing, form.Controls.OfType(Of Label).Select(Function(l) l.Text).FirstOrDefault(), message.GetValue(form)))
             OnAnswer()
             For Each box In form.Controls.OfType(Of TextBox)
-                box.Text = Reply
+                box.Text = "not-a-serial"
             Next
             CType(form.AcceptButton, Button).PerformClick()
         Next
