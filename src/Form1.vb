@@ -185,6 +185,7 @@ Public Class Form1
                     TreeView1.Refresh()
                     showfaves()
                 End If
+                myreg.Close()
             End If
         Catch ex As Exception
             MsgBox("You must select a channel before you can" & ControlChars.NewLine + "add it to faves")
@@ -200,6 +201,7 @@ Public Class Form1
                 ' and the user sees the message below.
                 myreg = My.Computer.Registry.CurrentUser.OpenSubKey("Software\" & appname & "\Faves\", True)
                 myreg.DeleteValue(TreeView1.SelectedNode.Text)
+                myreg.Close()
                 TreeView1.Nodes.Clear()
                 TreeView1.Refresh()
                 showfaves()
@@ -228,6 +230,7 @@ Public Class Form1
                 TreeView1.Nodes.Add(entries(c)).Tag = myfreg.GetValue(entries(c))
                 Application.DoEvents()
             Next
+            myfreg.Close()
         Catch ex As Exception
             MsgBox("You must add some channels to the faves" & ControlChars.NewLine + "before you can view them")
         End Try

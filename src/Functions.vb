@@ -38,6 +38,7 @@ Module Functions
             Loop
             FileClose(1)
         Catch ex As Exception
+            FileClose(1)
             MsgBox("Error: " & ex.Message & vbCr)
         End Try
         tree.FindForm.Text = "GoggleboxTV - " + tvlist

@@ -22,6 +22,9 @@ Public Class UpdateForm
             My.Computer.Network.DownloadFile("http://www.listupdates.example/update/version.txt", MyDocs + "/update/version.txt")
         Catch ex As Exception
             Me.Text = ex.Message
+            ' Keep the current version, so that the next run checks again.
+            My.Computer.FileSystem.WriteAllText(Form1.mydocs + "\update\version.txt", curver, False)
+            Exit Sub
         End Try
         updatever = My.Computer.FileSystem.ReadAllText(Form1.mydocs + "\update\version.txt")
         Label3.Text = Label3.Text + updatever
@@ -33,15 +36,15 @@ Public Class UpdateForm
             Label4.Text = "Update Is Available...Downloading."
             Label4.Visible = True
 
-            'Kill current files
-            If My.Computer.FileSystem.FileExists(Form1.mydocs + "\TV.ini") Then
-                My.Computer.FileSystem.DeleteFile(Form1.mydocs + "\TV.ini")
+            'Kill files of an earlier download; the current files stay until all new ones are in
+            If My.Computer.FileSystem.FileExists(Form1.mydocs + "\update\TV.ini") Then
+                My.Computer.FileSystem.DeleteFile(Form1.mydocs + "\update\TV.ini")
             End If
-            If My.Computer.FileSystem.FileExists(Form1.mydocs + "\Rad.ini") Then
-                My.Computer.FileSystem.DeleteFile(Form1.mydocs + "\Rad.ini")
+            If My.Computer.FileSystem.FileExists(Form1.mydocs + "\update\Rad.ini") Then
+                My.Computer.FileSystem.DeleteFile(Form1.mydocs + "\update\Rad.ini")
             End If
-            If My.Computer.FileSystem.FileExists(Form1.mydocs + "\Vid.ini") Then
-                My.Computer.FileSystem.DeleteFile(Form1.mydocs + "\Vid.ini")
+            If My.Computer.FileSystem.FileExists(Form1.mydocs + "\update\Vid.ini") Then
+                My.Computer.FileSystem.DeleteFile(Form1.mydocs + "\update\Vid.ini")
             End If
 
             Me.Refresh()
@@ -49,17 +52,22 @@ Public Class UpdateForm
             Try
                 Label4.Text = Label4.Text + "."
                 Me.Refresh()
-                My.Computer.Network.DownloadFile("http://www.listupdates.example/update/TV.ini", Form1.mydocs + "\TV.ini")
+                My.Computer.Network.DownloadFile("http://www.listupdates.example/update/TV.ini", Form1.mydocs + "\update\TV.ini")
                 Label4.Text = Label4.Text + "."
                 Me.Refresh()
-                My.Computer.Network.DownloadFile("http://www.listupdates.example/update/Rad.ini", Form1.mydocs + "\Rad.ini")
+                My.Computer.Network.DownloadFile("http://www.listupdates.example/update/Rad.ini", Form1.mydocs + "\update\Rad.ini")
                 Label4.Text = Label4.Text + "."
                 Me.Refresh()
-                My.Computer.Network.DownloadFile("http://www.listupdates.example/update/Vid.ini", Form1.mydocs + "\Vid.ini")
+                My.Computer.Network.DownloadFile("http://www.listupdates.example/update/Vid.ini", Form1.mydocs + "\update\Vid.ini")
+                My.Computer.FileSystem.MoveFile(Form1.mydocs + "\update\TV.ini", Form1.mydocs + "\TV.ini", True)
+                My.Computer.FileSystem.MoveFile(Form1.mydocs + "\update\Rad.ini", Form1.mydocs + "\Rad.ini", True)
+                My.Computer.FileSystem.MoveFile(Form1.mydocs + "\update\Vid.ini", Form1.mydocs + "\Vid.ini", True)
                 Label4.Text = Label4.Text + "Done."
                 Me.Refresh()
             Catch ex As Exception
                 Me.Text = ex.Message
+                ' Keep the current version, so that the next run fetches the lists again.
+                My.Computer.FileSystem.WriteAllText(Form1.mydocs + "\update\version.txt", curver, False)
             End Try
         Else
             Label4.Visible = True

@@ -20,10 +20,10 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Sub TvChannelsFillTheTreeAndAMissingListLeavesIt()
+    Sub TvChannelsFillTheTreeAMissingListLeavesItAndABrokenListIsReported()
         OnUiThread(Sub()
                        FreshProfile("TV.ini", TvList)
-                       Using New Dialogs
+                       Using dialogs As New Dialogs
                            Dim form As Form1 = App.Form1
                            form.Show()
                            Assert.Equal({"News", "Music"}, form.TreeView1.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
@@ -34,6 +34,14 @@ Public Class Form1Tests
                            My.Computer.FileSystem.DeleteFile(form.mydocs & "\TV.ini")
                            form.ToolStripButton1.PerformClick()
                            Assert.Equal(2, form.TreeView1.Nodes.Count)
+
+                           ' A list cut short is reported, and the next list still opens.
+                           IO.File.WriteAllText(form.mydocs & "\TV.ini", TvList.Remove(TvList.IndexOf("Music Two")))
+                           form.ToolStripButton1.PerformClick()
+                           Assert.Equal("Error: Input past end of file." & vbCr, dialogs.Said.Last)
+                           IO.File.WriteAllText(form.mydocs & "\TV.ini", TvList)
+                           form.ToolStripButton1.PerformClick()
+                           Assert.Equal(2, form.TreeView1.Nodes(1).Nodes.Count)
                        End Using
                    End Sub)
     End Sub

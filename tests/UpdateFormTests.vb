@@ -27,4 +27,34 @@ Public Class UpdateFormTests
                        End Using
                    End Sub)
     End Sub
+
+    <Fact>
+    Sub AFailedDownloadKeepsTheListsAndTheVersionSoTheNextUpdateTriesAgain()
+        Dim site As String = Environ("UPDATE_SITE") & "\update\"
+        OnUiThread(Sub()
+                       FreshProfile("TV.ini", TvList, "Rad.ini", "old", "Vid.ini", "old")
+                       Using New Dialogs
+                           Dim form As Form1 = App.Form1
+                           form.Show()
+                           Try
+                               ' The version file cannot be had.
+                               My.Computer.FileSystem.RenameFile(site & "version.txt", "version.away")
+                               form.ToolStripButton5.PerformClick()
+                               Assert.Equal("The remote server returned an error: (404) Not Found.", App.UpdateForm.Text)
+                               Assert.Equal("0", IO.File.ReadAllText(form.mydocs & "\update\version.txt"))
+                               App.UpdateForm.Close()
+
+                               ' A newer version is found, but one of its lists cannot be had.
+                               My.Computer.FileSystem.RenameFile(site & "version.away", "version.txt")
+                               My.Computer.FileSystem.RenameFile(site & "Rad.ini", "Rad.away")
+                               form.ToolStripButton5.PerformClick()
+                               Assert.Equal("The remote server returned an error: (404) Not Found.", App.UpdateForm.Text)
+                               Assert.Equal({TvList, "old", "old", "0"}, {"TV.ini", "Rad.ini", "Vid.ini", "update\version.txt"}.Select(Function(f) IO.File.ReadAllText(form.mydocs & "\" & f)))
+                           Finally
+                               If IO.File.Exists(site & "version.away") Then My.Computer.FileSystem.RenameFile(site & "version.away", "version.txt")
+                               If IO.File.Exists(site & "Rad.away") Then My.Computer.FileSystem.RenameFile(site & "Rad.away", "Rad.ini")
+                           End Try
+                       End Using
+                   End Sub)
+    End Sub
 End Class
