@@ -5,7 +5,6 @@ Public Class UpdateForm
     Private Sub UpdateForm_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         Dim curver As String = "0"
         Dim updatever As String = "0"
-        Dim MyDocs As Object = Form1.mydocs
 
         Label4.Visible = False
         Me.Refresh()
@@ -19,7 +18,7 @@ Public Class UpdateForm
         ' Mono's DownloadFile does not create a missing target folder.
         My.Computer.FileSystem.CreateDirectory(Form1.mydocs + "\update")
         Try
-            My.Computer.Network.DownloadFile("http://www.listupdates.example/update/version.txt", MyDocs + "/update/version.txt")
+            My.Computer.Network.DownloadFile("http://www.listupdates.example/update/version.txt", Form1.mydocs + "\update\version.txt")
         Catch ex As Exception
             Me.Text = ex.Message
             ' Keep the current version, so that the next run checks again.
