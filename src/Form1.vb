@@ -50,11 +50,9 @@ Public Class Form1
                 End If
             End If
 
-            Dim AdLinkTarget As String = "http://www.streamportal.example/ad.htm"
-
             ' Each link covers the whole label text, and its LinkData is the URL that the
             ' LinkClicked handlers pass to Process.Start.
-            LinkLabel1.Links.Add(0, LinkLabel1.Text.Length, AdLinkTarget)
+            LinkLabel1.Links.Add(0, LinkLabel1.Text.Length, "http://www.streamportal.example/ad.htm")
             LinkLabel2.Links.Add(0, LinkLabel2.Text.Length, "http://www.streamportal.example")
             LinkLabel3.Links.Add(0, LinkLabel3.Text.Length, "http://www.videosearchhub.example")
             LinkLabel4.Links.Add(0, LinkLabel4.Text.Length, "http://www.cartoonhub.example")
@@ -195,7 +193,6 @@ Public Class Form1
     Private Sub RemoveSelectedFromFavesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoveSelectedFromFavesToolStripMenuItem.Click
         Try
             If TreeView1.SelectedNode.Text.Length > 1 Then
-                Dim rootreg As RegistryKey = My.Computer.Registry.CurrentUser
                 Dim myreg As Microsoft.Win32.RegistryKey
                 ' If the Faves key does not exist, or the value is missing, an exception is raised
                 ' and the user sees the message below.
@@ -205,7 +202,6 @@ Public Class Form1
                 TreeView1.Nodes.Clear()
                 TreeView1.Refresh()
                 showfaves()
-                rootreg = Nothing
             End If
         Catch ex As Exception
             MsgBox("You must select a faves channel before you can" + ControlChars.NewLine + "delete it from faves")
