@@ -5,13 +5,12 @@ Module Functions
 
     Function FillTree(ByVal file As String, ByVal tree As TreeView)
         Dim y As Integer
-        Dim items As String
-        Dim lv As String
+        Dim category As String
+        Dim channel As String
         Dim x As Integer
-        Dim i As String
-        Dim cnt1 As String
+        Dim url As String
+        Dim count As String
         Dim tvlist As String
-        Dim result As Boolean = False
         tvlist = ""
         tree.Nodes.Clear()
         Try
@@ -23,15 +22,15 @@ Module Functions
 
             'Loop through categories
             Do While Not EOF(1)
-                items = LineInput(1)
-                cnt1 = LineInput(1)
-                tree.Nodes.Add(items)
+                category = LineInput(1)
+                count = LineInput(1)
+                tree.Nodes.Add(category)
 
                 'Loop through Channel List
-                For y = 1 To Val(cnt1)
-                    lv = LineInput(1)
-                    i = LineInput(1)
-                    tree.Nodes(x).Nodes.Add(lv).Tag = i
+                For y = 1 To Val(count)
+                    channel = LineInput(1)
+                    url = LineInput(1)
+                    tree.Nodes(x).Nodes.Add(channel).Tag = url
                 Next
 
                 x = x + 1
@@ -42,8 +41,7 @@ Module Functions
             MsgBox("Error: " & ex.Message & vbCr)
         End Try
         tree.FindForm.Text = "GoggleboxTV - " + tvlist
-        result = True
-        Return result
+        Return True
     End Function
 
 End Module
